@@ -38,7 +38,7 @@ Public Class Form2
             Dim dateiname As String = assemblyname + updateversion.ToString + ".exe"
             Dim updateversion2 As String
 
-            If CheckIfhttpFileExists("http://update.example/" + dateiname) = True Then
+            If CheckIfhttpFileExists(My.Settings.Updateserver + dateiname) = True Then
 
                 Me.Close()
                 Me.Dispose()
@@ -122,7 +122,7 @@ Public Class Form2
 
         Try
 
-            My.Computer.Network.DownloadFile("http://update.example/" + dateiname, updateordner + dateiname, "UPDATE_USER", "UPDATE_PASSWORD")
+            My.Computer.Network.DownloadFile(My.Settings.Updateserver + dateiname, updateordner + dateiname, "UPDATE_USER", "UPDATE_PASSWORD")
 
             batchzumkopierenerstellen(dateiname)
 
