@@ -49,11 +49,11 @@ Public Class IxleTra
         Dim ordnerpath As String = txtpath.Text
         'Aktuelles Datum
         Dim heute As Date = Date.Now
-        'Speichert die Eingabe Minuten in einen Integer Variable
-        Dim dauer As Integer = txttime.Text
 
         'Schreibfehler abfangen
         Try
+            'Speichert die Eingabe Minuten in einen Integer Variable
+            Dim dauer As Integer = txttime.Text
             'durchgehe alle Dateien im angegebenen Pfad
             For Each Datei As String In My.Computer.FileSystem.GetFiles(ordnerpath)
                 'Variable Dateianfang der Anfang der Datei speichern
@@ -71,22 +71,22 @@ Public Class IxleTra
                         ' Only one mail is sent per check, for the first overdue file found.
                         emailsenden()
 
-                        lblaktiv.Text = "Nächste Prüfung : " & DateTime.Now.AddMinutes(txttimerintervall.Text)
+                        lblaktiv.Text = "Nächste Prüfung : " & DateTime.Now.AddMinutes(Val(txttimerintervall.Text))
                         lblstatus.Text = "Letzte Prüfung: " & Date.Now & vbCrLf & "Es befinden sich Dateien in dem Ordner," & vbCrLf & "die das angegebene Dateialter überschritten haben!"
                         Exit Sub
                     End If
                 End If
             Next
         Catch ex As Exception
-            ' Folder errors end here without updating the status. Send errors are caught in
-            ' emailsenden, so the "found" status is still shown.
+            ' Folder errors and a Minuten field that is no number end here without updating the
+            ' status. Send errors are caught in emailsenden, so the "found" status is still shown.
             MsgBox("Fehler: " + ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
             Exit Sub
         End Try
 
 
         'Wenn da keine Datei älter ist, weise den user darauf hin!
-        lblaktiv.Text = "Nächste Prüfung : " & DateTime.Now.AddMinutes(txttimerintervall.Text)
+        lblaktiv.Text = "Nächste Prüfung : " & DateTime.Now.AddMinutes(Val(txttimerintervall.Text))
         lblstatus.Text = "Letzte Prüfung: " & Date.Now & vbCrLf & "Es befinden sich  keine Dateien in dem Ordner," & vbCrLf & "die das angegebene Dateialter überschritten haben!"
     End Sub
     Private Sub emailsenden()
@@ -214,10 +214,17 @@ Public Class IxleTra
         Else
             'Ansonsten aktivieren
             TimerAnToolStripMenuItem.Checked = True
-            ' Minutes to milliseconds: 5 gives 300000. Values above 35791 overflow Integer.
-            Dim zahl As Integer = txttimerintervall.Text
-            Dim zahl_ms As Integer = (60000 * zahl)
-            Timer1.Interval = zahl_ms
+            ' Minutes to milliseconds: 5 gives 300000. An interval that is empty, no number, not
+            ' positive or above 35791 (which overflows Integer) is refused and the timer stays off.
+            Try
+                Dim zahl As Integer = txttimerintervall.Text
+                Dim zahl_ms As Integer = (60000 * zahl)
+                Timer1.Interval = zahl_ms
+            Catch ex As Exception
+                TimerAnToolStripMenuItem.Checked = False
+                MsgBox("Fehler: " & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
+                Exit Sub
+            End Try
             Timer1.Start()
 
             lblaktiv.Text = "Nächste Prüfung : " & DateTime.Now.AddMinutes(txttimerintervall.Text)
@@ -227,9 +234,9 @@ Public Class IxleTra
 
     Private Sub txttimerintervall_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txttimerintervall.TextChanged
         Dim zahl As Integer
-        ' Partial or non-positive input is ignored here, so typing does not raise. Values above
-        ' 35791 still overflow below.
-        If Not Integer.TryParse(txttimerintervall.Text, zahl) OrElse zahl <= 0 Then Exit Sub
+        ' Partial, non-positive or too large input (above 35791 the milliseconds overflow Integer)
+        ' is ignored here, so typing does not raise.
+        If Not Integer.TryParse(txttimerintervall.Text, zahl) OrElse zahl <= 0 OrElse zahl > 35791 Then Exit Sub
         Dim zahl_ms As Integer = (60000 * zahl)
         Timer1.Interval = zahl_ms
 

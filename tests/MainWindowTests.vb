@@ -132,6 +132,10 @@ Public Class MainWindowTests
         Assert.False(f.Timer1.Enabled)
         Assert.True(f.txthost.Enabled)
         Assert.Equal("Der Prüftimer ist inaktiv", f.lblaktiv.Text)
+
+        ' Above 35791 minutes the milliseconds overflow: the edit is ignored, not raised.
+        f.txttimerintervall.Text = "40000"
+        Assert.Equal(2 * 60000, f.Timer1.Interval)
     End Sub
 
     <Fact>
