@@ -137,6 +137,9 @@ Public Class IxleTra
 
             'bei ";" splitten
             Dim Inhalte() As String = inhalt.Split(";")
+            For i As Integer = 0 To Inhalte.Length - 1
+                Inhalte(i) = Inhalte(i).Replace("%3B", ";").Replace("%25", "%")
+            Next
             'inhalte in variablen schreiben
             txthost.Text = Inhalte(0)
             txtport.Text = Inhalte(1)
@@ -170,9 +173,9 @@ Public Class IxleTra
         Dim inhalt As String
 
         Try
-            ' This order must match the indexes in inilesen. A ";" typed into any field, such as
-            ' the mail body, shifts every later field on the next start.
-            inhalt = txthost.Text & ";" & txtport.Text & ";" & txtuser.Text & ";" & txtpw.Text & ";" & txtabsender.Text & ";" & txtbetreff.Text & ";" & txtempfänger0.Text & ";" & txtmailinhalt.Text & ";" & txtpath.Text & ";" & txtdateianfang.Text & ";" & txttime.Text & ";" & txttimerintervall.Text
+            ' This order must match the indexes in inilesen. A ";" or "%" typed into a field, such
+            ' as the mail body, is written as "%3B" or "%25", and inilesen turns it back.
+            inhalt = String.Join(";", Array.ConvertAll({txthost.Text, txtport.Text, txtuser.Text, txtpw.Text, txtabsender.Text, txtbetreff.Text, txtempfänger0.Text, txtmailinhalt.Text, txtpath.Text, txtdateianfang.Text, txttime.Text, txttimerintervall.Text}, Function(feld) feld.Replace("%", "%25").Replace(";", "%3B")))
             My.Computer.FileSystem.WriteAllText(inipath, inhalt, False)
 
 

@@ -69,13 +69,16 @@ Public Class MainWindowTests
         Dim f = Starten()
         f.txthost.Text = "mail.example.test"
         f.txtbetreff.Text = "Neu"
+        f.txtmailinhalt.Text = "Bitte; zu 100% pruefen"
         f.txttimerintervall.Text = "7"
         f.Close()
 
-        Assert.Equal("mail.example.test;2525;user;pw;alarm@example.test;Neu;admin@example.test;Bitte pruefen;" & ordner & ";alt;30;7", File.ReadAllText(inipath))
+        Assert.Equal("mail.example.test;2525;user;pw;alarm@example.test;Neu;admin@example.test;Bitte%3B zu 100%25 pruefen;" & ordner & ";alt;30;7", File.ReadAllText(inipath))
         Dim zweiter = Starten()
         Assert.Equal("mail.example.test", zweiter.txthost.Text)
         Assert.Equal("Neu", zweiter.txtbetreff.Text)
+        Assert.Equal("Bitte; zu 100% pruefen", zweiter.txtmailinhalt.Text)
+        Assert.Equal(ordner, zweiter.txtpath.Text)
         Assert.Equal("7", zweiter.txttimerintervall.Text)
     End Sub
 
