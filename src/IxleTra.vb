@@ -144,7 +144,12 @@ Public Class IxleTra
             txthost.Text = Inhalte(0)
             txtport.Text = Inhalte(1)
             txtuser.Text = Inhalte(2)
-            txtpw.Text = Inhalte(3)
+            Try
+                txtpw.Text = System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(Inhalte(3)), Nothing, DataProtectionScope.CurrentUser))
+            Catch
+                ' A password saved before it was protected stands in plain text.
+                txtpw.Text = Inhalte(3)
+            End Try
             txtabsender.Text = Inhalte(4)
             txtbetreff.Text = Inhalte(5)
             txtempfänger0.Text = Inhalte(6)
@@ -174,8 +179,10 @@ Public Class IxleTra
 
         Try
             ' This order must match the indexes in inilesen. A ";" or "%" typed into a field, such
-            ' as the mail body, is written as "%3B" or "%25", and inilesen turns it back.
-            inhalt = String.Join(";", Array.ConvertAll({txthost.Text, txtport.Text, txtuser.Text, txtpw.Text, txtabsender.Text, txtbetreff.Text, txtempfänger0.Text, txtmailinhalt.Text, txtpath.Text, txtdateianfang.Text, txttime.Text, txttimerintervall.Text}, Function(feld) feld.Replace("%", "%25").Replace(";", "%3B")))
+            ' as the mail body, is written as "%3B" or "%25", and inilesen turns it back. The
+            ' password is stored protected for the current Windows user (DPAPI), not in plain text.
+            Dim pw As String = Convert.ToBase64String(ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(txtpw.Text), Nothing, DataProtectionScope.CurrentUser))
+            inhalt = String.Join(";", Array.ConvertAll({txthost.Text, txtport.Text, txtuser.Text, pw, txtabsender.Text, txtbetreff.Text, txtempfänger0.Text, txtmailinhalt.Text, txtpath.Text, txtdateianfang.Text, txttime.Text, txttimerintervall.Text}, Function(feld) feld.Replace("%", "%25").Replace(";", "%3B")))
             My.Computer.FileSystem.WriteAllText(inipath, inhalt, False)
 
 

@@ -73,8 +73,12 @@ Public Class MainWindowTests
         f.txttimerintervall.Text = "7"
         f.Close()
 
-        Assert.Equal("mail.example.test;2525;user;pw;alarm@example.test;Neu;admin@example.test;Bitte%3B zu 100%25 pruefen;" & ordner & ";alt;30;7", File.ReadAllText(inipath))
+        Dim felder As String() = File.ReadAllText(inipath).Split(";"c)
+        Assert.NotEqual("pw", felder(3))
+        felder(3) = "pw"
+        Assert.Equal("mail.example.test;2525;user;pw;alarm@example.test;Neu;admin@example.test;Bitte%3B zu 100%25 pruefen;" & ordner & ";alt;30;7", String.Join(";", felder))
         Dim zweiter = Starten()
+        Assert.Equal("pw", zweiter.txtpw.Text)
         Assert.Equal("mail.example.test", zweiter.txthost.Text)
         Assert.Equal("Neu", zweiter.txtbetreff.Text)
         Assert.Equal("Bitte; zu 100% pruefen", zweiter.txtmailinhalt.Text)
