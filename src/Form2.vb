@@ -64,7 +64,8 @@ Public Class Form2
 
 
                 If Result2 = DialogResult.Yes Then
-                    updatedownload(dateiname)
+                    ' A failed download has told the user why; nothing is offered for install.
+                    If Not updatedownload(dateiname) Then Exit Sub
                     updateheruntergeladen = True
                     Exit For
                 Else
@@ -114,7 +115,7 @@ Public Class Form2
         Return True
     End Function
 
-    Private Sub updatedownload(ByVal dateiname As String)
+    Private Function updatedownload(ByVal dateiname As String) As Boolean
 
         Dim updateordner As String
         updateordner = Application.StartupPath + "\update\"
@@ -125,16 +126,18 @@ Public Class Form2
             My.Computer.Network.DownloadFile(My.Settings.Updateserver + dateiname, updateordner + dateiname, "UPDATE_USER", "UPDATE_PASSWORD")
 
             batchzumkopierenerstellen(dateiname)
+            Return True
 
         Catch ex As System.Net.WebException
 
             MsgBox("Es ist noch kein Update verfügbar!", MsgBoxStyle.Information)
 
         Catch ex As Exception
-
+            MsgBox("Fehler: " & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
         End Try
+        Return False
 
-    End Sub
+    End Function
 
     Sub batchzumkopierenerstellen(ByVal dateiname As String)
 
@@ -150,7 +153,7 @@ Public Class Form2
         content = vbCrLf & vbCrLf & "tskill " & My.Application.Info.AssemblyName & _
             vbCrLf & "del """ & Application.StartupPath & "\" & My.Application.Info.AssemblyName & ".exe""" & _
             vbCrLf & "Copy """ & Application.StartupPath & "\update\" & dateiname & """ """ & Application.StartupPath & "\" & My.Application.Info.AssemblyName & ".exe""" & _
-            vbCrLf & "start " & Application.StartupPath & "\" & My.Application.Info.AssemblyName & ".exe" & _
+            vbCrLf & "start """" """ & Application.StartupPath & "\" & My.Application.Info.AssemblyName & ".exe""" & _
             vbCrLf & "echo msgbox""" & My.Application.Info.AssemblyName & " wurde erfolgreich aktualisiert!"">a.vbs&a.vbs&del a.vbs"
 
         My.Computer.FileSystem.WriteAllText(batchpfad, content, False)

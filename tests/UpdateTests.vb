@@ -18,6 +18,8 @@ Public Class UpdateTests
 
             Dim batch As String = File.ReadAllText(updateordner & "copy.bat")
             Assert.Contains("Copy """ & Application.StartupPath & "\update\IxleTra11.exe"" """ & Application.StartupPath & "\IxleTra.exe""", batch)
+            ' Quoted, so a folder with spaces starts; the empty "" is start's window title.
+            Assert.Contains("start """" """ & Application.StartupPath & "\IxleTra.exe""", batch)
         Finally
             f.Dispose()
             If Directory.Exists(updateordner) Then Directory.Delete(updateordner, True)
