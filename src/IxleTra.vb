@@ -119,6 +119,9 @@ Public Class IxleTra
         Catch ex As Exception
             MsgBox("Fehler: " & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
             Exit Sub
+        Finally
+            message.Dispose()
+            Smpt.Dispose()
         End Try
 
 
@@ -159,10 +162,9 @@ Public Class IxleTra
             txttime.Text = Inhalte(10)
             txttimerintervall.Text = Inhalte(11)
         Catch ex As Exception
-            ' The exception text is compared, so this message appears only when the runtime
-            ' reports it in German. A file freshly made by createini has one empty field, so
-            ' reading stops at index 1.
-            If ex.Message = "Der Index war außerhalb des Arraybereichs." Then
+            ' A file freshly made by createini has one empty field, so reading stops at index 1
+            ' with this message, in any language of the runtime.
+            If TypeOf ex Is IndexOutOfRangeException Then
                 MsgBox("Fehler: Der Inhalt der ini Datei konnte nicht gelesen werden!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
             Else
                 MsgBox("Fehler: " & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
