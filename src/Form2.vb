@@ -27,7 +27,7 @@ Public Class Form2
         Me.Refresh()
 
         Application.DoEvents()
-        Dim version As Integer = (My.Application.Info.Version.Major & My.Application.Info.Version.Minor)
+        Dim version As Integer = My.Application.Info.Version.Major & My.Application.Info.Version.Minor
         Dim assemblyname As String = My.Application.Info.AssemblyName
 
 
@@ -57,7 +57,6 @@ Public Class Form2
 
                 Application.DoEvents()
 
-                dateiname = assemblyname + updateversion.ToString + ".exe"
                 updateversion2 = updateversion.ToString.Insert(1, ".")
 
                 Dim Result2 As MsgBoxResult = MsgBox("Update gefunden," + vbNewLine + "möchten sie die Version: " + updateversion2 + " herunterladen?", MsgBoxStyle.YesNo)

@@ -56,11 +56,8 @@ Public Class IxleTra
             Dim dauer As Integer = txttime.Text
             'durchgehe alle Dateien im angegebenen Pfad
             For Each Datei As String In My.Computer.FileSystem.GetFiles(ordnerpath)
-                'Variable Dateianfang der Anfang der Datei speichern
-                Dim Dateianfang As String = txtdateianfang.Text
-
                 'Wenn der Sucheintrag der Dateianfang in der Variable Datei stimmt und die erstelle Zeit Datei älter als die
-                If System.IO.Path.GetFileName(Datei).StartsWith(Dateianfang) Or txtdateianfang.Text = ".*" Then
+                If System.IO.Path.GetFileName(Datei).StartsWith(txtdateianfang.Text) Or txtdateianfang.Text = ".*" Then
                     ' This uses the creation time, not the last write time. Created 10:00 with 30
                     ' minutes: an alert is sent from 10:30 on.
                     Dim dateidatum As Date = System.IO.File.GetCreationTime(Datei)
@@ -90,7 +87,6 @@ Public Class IxleTra
         lblstatus.Text = "Letzte Prüfung: " & Date.Now & vbCrLf & "Es befinden sich  keine Dateien in dem Ordner," & vbCrLf & "die das angegebene Dateialter überschritten haben!"
     End Sub
     Private Sub emailsenden()
-        Dim mailinhalt As String = txtmailinhalt.Text
         '************************************************************************eMail Variablen Festlegung
         Dim message As MailMessage = New MailMessage()
         Dim cred As NetworkCredential = New NetworkCredential()
@@ -114,7 +110,7 @@ Public Class IxleTra
             message.To.Add(txtempfänger0.Text)
 
             message.Subject = txtbetreff.Text
-            message.Body = mailinhalt
+            message.Body = txtmailinhalt.Text
             Smpt.Send(message)
         Catch ex As Exception
             MsgBox("Fehler: " & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
@@ -230,8 +226,7 @@ Public Class IxleTra
             ' positive or above 35791 (which overflows Integer) is refused and the timer stays off.
             Try
                 Dim zahl As Integer = txttimerintervall.Text
-                Dim zahl_ms As Integer = (60000 * zahl)
-                Timer1.Interval = zahl_ms
+                Timer1.Interval = 60000 * zahl
             Catch ex As Exception
                 TimerAnToolStripMenuItem.Checked = False
                 MsgBox("Fehler: " & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
@@ -249,8 +244,7 @@ Public Class IxleTra
         ' Partial, non-positive or too large input (above 35791 the milliseconds overflow Integer)
         ' is ignored here, so typing does not raise.
         If Not Integer.TryParse(txttimerintervall.Text, zahl) OrElse zahl <= 0 OrElse zahl > 35791 Then Exit Sub
-        Dim zahl_ms As Integer = (60000 * zahl)
-        Timer1.Interval = zahl_ms
+        Timer1.Interval = 60000 * zahl
 
         lblaktiv.Text = "Nächste Prüfung : " & DateTime.Now.AddMinutes(txttimerintervall.Text)
 
