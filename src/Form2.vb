@@ -36,7 +36,7 @@ Public Class Form2
         For updateversion = version + 1 To 99
 
             Dim dateiname As String = assemblyname + updateversion.ToString + ".exe"
-            Dim updateversion2 As String
+            Dim versionsnummer As String
 
             If CheckIfhttpFileExists(My.Settings.Updateserver + dateiname) = True Then
 
@@ -57,9 +57,9 @@ Public Class Form2
 
                 Application.DoEvents()
 
-                updateversion2 = updateversion.ToString.Insert(1, ".")
+                versionsnummer = updateversion.ToString.Insert(1, ".")
 
-                Dim Result2 As MsgBoxResult = MsgBox("Update gefunden," + vbNewLine + "möchten sie die Version: " + updateversion2 + " herunterladen?", MsgBoxStyle.YesNo)
+                Dim Result2 As MsgBoxResult = MsgBox("Update gefunden," + vbNewLine + "möchten sie die Version: " + versionsnummer + " herunterladen?", MsgBoxStyle.YesNo)
 
 
                 If Result2 = DialogResult.Yes Then

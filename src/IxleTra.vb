@@ -90,19 +90,19 @@ Public Class IxleTra
         '************************************************************************eMail Variablen Festlegung
         Dim message As MailMessage = New MailMessage()
         Dim cred As NetworkCredential = New NetworkCredential()
-        Dim Smpt As SmtpClient = New SmtpClient()
-        Smpt.Host = txthost.Text
+        Dim smtp As SmtpClient = New SmtpClient()
+        smtp.Host = txthost.Text
 
         If txtport.Text = "" Then
             ' The default 25 is written back into the field, so it is saved on close.
             txtport.Text = 25
         End If
-        Smpt.Port = txtport.Text
+        smtp.Port = txtport.Text
 
         cred.UserName = txtuser.Text
         cred.Password = txtpw.Text
-        Smpt.UseDefaultCredentials = False
-        Smpt.Credentials = cred
+        smtp.UseDefaultCredentials = False
+        smtp.Credentials = cred
         Try
 
             message.IsBodyHtml = False
@@ -111,13 +111,13 @@ Public Class IxleTra
 
             message.Subject = txtbetreff.Text
             message.Body = txtmailinhalt.Text
-            Smpt.Send(message)
+            smtp.Send(message)
         Catch ex As Exception
             MsgBox("Fehler: " & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
             Exit Sub
         Finally
             message.Dispose()
-            Smpt.Dispose()
+            smtp.Dispose()
         End Try
 
 
@@ -193,7 +193,7 @@ Public Class IxleTra
     End Sub
 
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub IxleTra_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Settings are only written on closing. Until then, edits live only in the text boxes.
         saveini() 'beim beenden des programes die ini schreiben
     End Sub
